@@ -124,10 +124,14 @@ Public Class Notepad
 
     Private Sub TempOpenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TempOpenToolStripMenuItem.Click
         Dim new_name As String = InputBox("Temp name:", "Temp name", tmp)
-        RichTextBox1.Text = My.Computer.FileSystem.ReadAllText(IO.Path.GetTempPath() & "text-notepad_" & new_name & ".txt", coding)
-        ' The name is set only after the read returns, so a failed read keeps the previous draft
-        ' name.
-        tmp = new_name
+        Try
+            RichTextBox1.Text = My.Computer.FileSystem.ReadAllText(IO.Path.GetTempPath() & "text-notepad_" & new_name & ".txt", coding)
+            ' The name is set only after the read returns, so a failed read keeps the previous draft
+            ' name and the text.
+            tmp = new_name
+        Catch ex As IOException
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Temp open")
+        End Try
     End Sub
     Sub tmp_save_as()
         ' An empty answer, as from Cancel, is stored as the name and saves to text-notepad_.txt.

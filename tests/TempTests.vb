@@ -45,16 +45,19 @@ Public Class TempTests
     End Sub
 
     <Fact>
-    Public Sub TempOpenOfAMissingDraftFailsAndKeepsTheCurrentName()
+    Public Sub TempOpenOfAMissingDraftSaysSoAndKeepsTheTextAndTheCurrentName()
         user.Replies("OK", name)
         user.Replies("OK", name & "-missing")
+        user.Replies("OK")
         notepad.TempSaveAsToolStripMenuItem.PerformClick()
-        Assert.Throws(Of IO.FileNotFoundException)(Sub() notepad.TempOpenToolStripMenuItem.PerformClick())
-
         notepad.RichTextBox1.Text = "kept"
+        notepad.TempOpenToolStripMenuItem.PerformClick()
+        Assert.Equal("kept", notepad.RichTextBox1.Text)
+
         notepad.TempSaveToolStripMenuItem.PerformClick()
         Assert.Equal("kept", IO.File.ReadAllText(Draft(name)))
         Assert.False(IO.File.Exists(Draft(name & "-missing")))
+        Assert.Equal({"Temp name", "Temp name", "Temp open"}, user.Asked)
     End Sub
 
     <Fact>
