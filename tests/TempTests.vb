@@ -61,16 +61,24 @@ Public Class TempTests
     End Sub
 
     <Fact>
-    Public Sub TempDeleteDeletesTheNamedDraftAndKeepsTheCurrentName()
+    Public Sub TempDeleteDeletesTheNamedDraftOnlyAndKeepsTheCurrentName()
+        IO.File.WriteAllText(Draft(""), "")
         user.Replies("OK", name)
+        user.Replies("OK")
+        user.Replies("Cancel")
+        user.Replies("OK", name & "-missing")
         user.Replies("OK")
         notepad.TempSaveAsToolStripMenuItem.PerformClick()
         notepad.TempDeleteToolStripMenuItem.PerformClick()
         Assert.False(IO.File.Exists(Draft(name)))
+        notepad.TempDeleteToolStripMenuItem.PerformClick()
+        notepad.TempDeleteToolStripMenuItem.PerformClick()
+        Assert.True(IO.File.Exists(Draft("")))
 
         notepad.TempSaveToolStripMenuItem.PerformClick()
         Assert.True(IO.File.Exists(Draft(name)))
-        Assert.Equal({"Temp name", "Temp name"}, user.Asked)
+        Assert.Equal({"Temp name", "Temp name", "Temp name", "Temp name", "Temp delete"}, user.Asked)
+        IO.File.Delete(Draft(""))
     End Sub
 
     <Fact>
