@@ -1,4 +1,4 @@
-Imports System.io
+Imports System.IO
 Public Class Notepad
     ''' <summary>
     ''' UTF-8 matches the item the designer checks at startup.
