@@ -159,13 +159,13 @@ Public Class Notepad
 
 
     Private Sub TempDeleteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TempDeleteToolStripMenuItem.Click
-        Dim thm As String = InputBox("Temp name:", "Temp name", tmp)
+        Dim del_name As String = InputBox("Temp name:", "Temp name", tmp)
         ' An empty answer, as from Cancel, deletes nothing.
-        If thm = Nothing Then Exit Sub
+        If del_name = Nothing Then Exit Sub
         ' The file is deleted permanently, not sent to the Recycle Bin. The draft name is kept, so
         ' a later Temp save recreates the file.
         Try
-            My.Computer.FileSystem.DeleteFile(IO.Path.GetTempPath() & "text-notepad_" & thm & ".txt", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+            My.Computer.FileSystem.DeleteFile(IO.Path.GetTempPath() & "text-notepad_" & del_name & ".txt", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
         Catch ex As IOException
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Temp delete")
         End Try
