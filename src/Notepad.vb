@@ -135,8 +135,7 @@ Public Class Notepad
     End Sub
     Sub tmp_save_as()
         ' An empty answer, as from Cancel, is stored as the name and saves to text-notepad_.txt.
-        Dim new_name As String = InputBox("Temp name:", "Temp name", tmp)
-        tmp = new_name
+        tmp = InputBox("Temp name:", "Temp name", tmp)
         tmp_save()
     End Sub
     Sub tmp_save()
